@@ -434,6 +434,13 @@ Module Module1_Read_Write
     End Sub
 
     '-------------------------------------------------------------------
+    ''' <summary>
+    ''' The byte that stands for one character of the password: its character code.
+    ''' </summary>
+    Public Function MCodeWRITE(ByVal str As String) As Byte
+        Return Asc(str)
+    End Function
+    '-------------------------------------------------------------------
     Public Sub WRITEMIMA()   '一個擁有輸出功能的程序，將資料轉成可輸出檔案資料存入WriteData陣列內
         ' An empty new password leaves the image and MIMACLEAR unchanged.
         If Form1.TextBox2.Text = "" Then

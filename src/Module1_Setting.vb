@@ -131,7 +131,7 @@ EndLine:
         Com1Max = Index / 3
 
         '得到通道数
-        For I5 = I3 To FileLong
+        For I5 = I3 To FileLong - 2
             If Mid(Replace(SetLang(I5), " ", ""), 1, 7).ToUpper = "CHANNEL" Then
                 ' "Channel=" is 8 characters, so "Channel = 16" gives 16. The prefix test ignores
                 ' case.
