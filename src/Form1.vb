@@ -11,4 +11,28 @@ Public Class Form1
         SelectIni()
         NewLoad()
     End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        ' Clearing the list gives -1, which names no band.
+        If ComboBox1.SelectedIndex < 0 Then Exit Sub
+        RXFQMin = SetRXFQMin(ComboBox1.SelectedIndex)
+        RXFQMax = SetRXFQMax(ComboBox1.SelectedIndex)
+    End Sub
+
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.Click
+        NewLoad1(ComboBox1.SelectedIndex)
+    End Sub
+
+    Private Sub LanguageMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenu.Click
+        Form4.ShowDialog()
+    End Sub
+
+    Private Sub ComboBox6_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox6.SelectionChangeCommitted
+        ' Only the user's pick writes the receive mode into every channel.
+        SaveData(ComboBox6.SelectedIndex)
+    End Sub
+
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged, TextBox2.TextChanged
+        WRITEMIMA()
+    End Sub
 End Class

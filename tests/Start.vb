@@ -12,4 +12,31 @@ Friend Module Start
         main.Show()
         Return main
     End Function
+
+    ''' <summary>
+    ''' Sets the sixteen channels' rows (7 to 38) to &amp;HFF, as a read of a radio with no channel gives.
+    ''' </summary>
+    Sub EmptyChannels()
+        For row As Integer = 7 To 38
+            For col As Integer = 0 To 11
+                ReadData(row, col) = &HFF
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Writes channel 1 to 16 as the radio stores it: the frequency's eight digits from byte 7
+    ''' down to byte 4, then the tone and the code, low byte first, and the flag byte.
+    ''' </summary>
+    Sub PutChannel(ByVal channel As Integer, ByVal freq As String, ByVal tone As Integer, ByVal code As Integer, ByVal flags As Byte)
+        Dim row As Integer = 2 * channel + 5
+        For i As Integer = 0 To 3
+            ReadData(row, 7 - i) = Convert.ToByte(freq.Substring(2 * i, 2), 16)
+        Next
+        ReadData(row + 1, 4) = tone And &HFF
+        ReadData(row + 1, 5) = tone >> 8
+        ReadData(row + 1, 6) = code And &HFF
+        ReadData(row + 1, 7) = code >> 8
+        ReadData(row + 1, 8) = flags
+    End Sub
 End Module
