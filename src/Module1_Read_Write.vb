@@ -210,7 +210,7 @@ Module Module1_Read_Write
                 End If
 
                 '如果DCSN不存在
-                If STRDCSN = "ffff" Then
+                If STRDCSN = "FFFF" Then
                     '那該頻道4是"off"
                     Form1.DGV.Item(4, SINTFQ).Value = "off"
                 Else
@@ -220,7 +220,7 @@ Module Module1_Read_Write
                         STRDCSN = Format(Val(STRDCSN) / 10, "0.0")
                     ElseIf Left(STRDCSN, 1) = "8" Then
                         STRDCSN = Replace("d" & Mid(STRDCSN, 2, 3) & "n", " ", "")   '前1，中3，尾1，共5碼
-                    ElseIf Left(STRDCSN, 1) = "c" Then
+                    ElseIf Left(STRDCSN, 1) = "C" Then
                         STRDCSN = Replace("d" & Mid(STRDCSN, 2, 3) & "i", " ", "")   '前1，中3，尾1，共5碼
                     Else
                         STRDCSN = Format(Val(STRDCSN) / 10, "0.0")

@@ -47,4 +47,17 @@ Public Class DisplayTests
         Form1_Asetup()
         Assert.Equal({446, 447}, {RXFQMin, RXFQMax})
     End Sub
+
+    <Fact>
+    Sub TxCodeColumnShowsOffInvertedAndNormalCodes()
+        Dim main = OpenForm1()
+        EmptyChannels()
+        PutChannel(1, "44600625", &H670, &HFFFF, &H0)
+        PutChannel(2, "44601875", &H670, &HC023, &H0)
+        PutChannel(3, "44603125", &H670, &H8023, &H0)
+
+        SelectIni()
+
+        Assert.Equal({"off", "d023i", "d023n"}, {0, 1, 2}.Select(Function(r) main.DGV(4, r).Value))
+    End Sub
 End Class
