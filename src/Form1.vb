@@ -23,6 +23,10 @@ Public Class Form1
         NewLoad1(ComboBox1.SelectedIndex)
     End Sub
 
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
     Private Sub LanguageMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageMenu.Click
         Form4.ShowDialog()
     End Sub

@@ -54,6 +54,13 @@ Public Class ControlTests
     End Sub
 
     <Fact>
+    Sub ExitClosesTheMainWindow()
+        Dim main = OpenForm1()
+        main.ExitToolStripMenuItem.PerformClick()
+        Assert.True(main.IsDisposed)
+    End Sub
+
+    <Fact>
     Sub OnlyAUsersPickInComboBox6WritesTheReceiveBit()
         Dim main = OpenForm1()
         EmptyChannels()
