@@ -41,16 +41,11 @@ Public Class ControlTests
     ''' <summary>Opens Language from the menu and, once the dialog shows, picks an item and clicks OK.</summary>
     Private Sub ChooseLanguage(ByVal main As Form1, ByVal item As Integer)
         Dim dialog As Form4 = Analog1.My.MyProject.Forms.Form4
-        Dim pick As EventHandler = Nothing
-        pick = Sub()
-                   If Not dialog.Visible Then Return
-                   RemoveHandler Application.Idle, pick
+        Answer(dialog, AddressOf main.LanguageMenu.PerformClick,
+               Sub()
                    dialog.ComboBox1.SelectedIndex = item
                    dialog.Button1.PerformClick()
-               End Sub
-        AddHandler Application.Idle, pick
-        main.LanguageMenu.PerformClick()
-        Assert.False(dialog.Visible)
+               End Sub)
     End Sub
 
     <Fact>

@@ -39,4 +39,31 @@ Friend Module Start
         ReadData(row + 1, 7) = code >> 8
         ReadData(row + 1, 8) = flags
     End Sub
+
+    ''' <summary>
+    ''' Runs show, which opens dialog modally, and calls act once the dialog shows. Fails, rather
+    ''' than hang, when the dialog is still open two seconds later.
+    ''' </summary>
+    Sub Answer(ByVal dialog As Form, ByVal show As Action, ByVal act As Action)
+        Dim stuck As Boolean = False
+        Dim limit As New Timer With {.Interval = 2000}
+        AddHandler limit.Tick, Sub()
+                                   limit.Stop()
+                                   stuck = dialog.Visible
+                                   dialog.Close()
+                               End Sub
+        Dim pick As EventHandler = Nothing
+        pick = Sub()
+                   If Not dialog.Visible Then Return
+                   RemoveHandler Application.Idle, pick
+                   act()
+               End Sub
+        AddHandler Application.Idle, pick
+        limit.Start()
+        show()
+        limit.Dispose()
+        RemoveHandler Application.Idle, pick
+        Assert.False(stuck, dialog.Name & " did not close")
+        Assert.False(dialog.Visible)
+    End Sub
 End Module
