@@ -656,7 +656,7 @@ Module Module1_DataPublic
     End Sub
     ''' <summary>
     ''' Fills and shows the shared Form6 as a modal dialog, blocking until it is closed. A = 0 shows
-    ''' only Button2 and A = 1 relabels three buttons; any other A shows nothing.
+    ''' only Button2 and A = 1 relabels and shows three buttons; any other A shows nothing.
     ''' </summary>
     Public Sub FormMsgBox(ByVal A As Integer, ByVal str As String)
         If A = 0 Then
@@ -673,14 +673,14 @@ Module Module1_DataPublic
             Form6.ShowDialog()
         ElseIf A = 1 Then
 
-            ' This branch sets no Visible property, so the buttons keep the visibility left by the
-            ' previous call. After a mode-0 call, Button1 and Button3 stay hidden on the shared
-            ' Form6 instance.
             Form6.Text = "ZA-723"
             Form6.Button3.Text = LangStr(1409)
             Form6.Button2.Text = LangStr(1002)
             Form6.Button1.Text = LangStr(1410)
             Form6.Label1.Text = str
+            Form6.Button1.Visible = True
+            Form6.Button2.Visible = True
+            Form6.Button3.Visible = True
             Form6.ShowDialog()
         ElseIf A = 2 Then
 

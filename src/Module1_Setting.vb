@@ -59,7 +59,7 @@ Module Module1_Setting
 
         ' Only the first line sets the language. Spaces are removed and case is ignored, and any
         ' other value means English.
-        Setlanguage = Replace(SetLang(0), " ", "").ToLower
+        Setlanguage = LCase(Replace(SetLang(0), " ", ""))
         If Setlanguage = "language=chinese" Then
             LangFlag = True
         Else
@@ -77,17 +77,17 @@ Module Module1_Setting
 
         ' 得到大项的设置
         For I5 = 0 To I0
-            Setstr = Mid(Replace(SetLang(I5), " ", "").ToLower, 1, 9)
+            Setstr = Mid(Replace(SetLang(I5), " ", ""), 1, 9).ToLower
             If Setstr = "masterkey" Then
                 ' "masterkey=" is 10 characters, so the value starts at 11 and only its first 6
                 ' characters are kept.
                 AllKey = Mid(Replace(SetLang(I5), " ", ""), 11, 6)
             End If
-            Setstr = Mid(Replace(SetLang(I5), " ", "").ToLower, 1, 9)
+            Setstr = Mid(Replace(SetLang(I5), " ", ""), 1, 9).ToLower
             If Setstr = "radioname" Then
                 DatFirstName = Mid(Replace(SetLang(I5), " ", ""), 11, Len(Replace(SetLang(I5), " ", "")) - 10)
             End If
-            Setstr = Mid(Replace(SetLang(I5), " ", "").ToLower, 1, 7)
+            Setstr = Mid(Replace(SetLang(I5), " ", ""), 1, 7).ToLower
             If Setstr = "comport" Then
                 ' "Comport=" is 8 characters after spaces are removed: "Comport = COM3" gives
                 ' "COM3".
@@ -139,7 +139,7 @@ EndLine:
 
             End If
             ' 取得文件头
-            Setstr = Mid(Replace(SetLang(I5), " ", "").ToLower, 1, 13)
+            Setstr = Mid(Replace(SetLang(I5), " ", ""), 1, 13).ToLower
             If Setstr = "communication" Then
                 ' "communication=" is 14 characters; at most 21 characters after it are kept.
                 HANDSRT = Mid(Replace(SetLang(I5), " ", ""), 15, 21)
@@ -378,8 +378,13 @@ EndLine:
             .ComboBox13.Items.Clear()
             .ComboBox13.Items.Add(LangStr(1316))
             .ComboBox13.Items.Add(LangStr(1317))
-            ' Bits 4 and 5, shifted down: &H10 gives index 1.
-            .ComboBox13.SelectedIndex = (ReadData(125, 4) And &H30) \ &H10
+            ' Bits 4 and 5, shifted down: &H10 gives index 1. &H20 and &H30 are past the two items
+            ' and fall back to 0.
+            Try
+                .ComboBox13.SelectedIndex = (ReadData(125, 4) And &H30) \ &H10
+            Catch
+                .ComboBox13.SelectedIndex = 0
+            End Try
             .ComboBox10.Items.Clear()
             .ComboBox10.Items.Add(LangStr(1316))
             .ComboBox10.Items.Add(LangStr(1317))

@@ -28,6 +28,11 @@ Public Class DisplayTests
         Assert.Equal(1, main.ComboBox8.SelectedIndex)
         Assert.Equal(1, main.ComboBox13.SelectedIndex)
         Assert.Equal(2, main.ComboBox14.SelectedIndex)
+
+        ' Bit 5 would give Brightness index 2 of its two; it shows Off, as ReadToLoad does.
+        ReadData(125, 4) = &H20
+        SelectIni()
+        Assert.Equal(0, main.ComboBox13.SelectedIndex)
     End Sub
 
     <Fact>
