@@ -10,7 +10,7 @@ Module Module1_Setting
     Public AllKey As String
     Public HANDSRT As String
     Public DatFirstName As String
-    Public SaveCompotr As String
+    Public SaveComport As String
     ''' <summary>
     ''' Indexed by the single digit that ends an FqValue, DataMin or DataMax key, so only slots 0 to
     ''' 9 are ever filled.
@@ -34,11 +34,8 @@ Module Module1_Setting
         Dim Setstr As String
         Dim I5 As Integer
         Dim I6 As Integer
-        Dim Structring0() As String
-        Dim Structring1() As String
-        Dim Structring2() As String
-        Dim I0 As Integer
-        Dim I3 As Integer
+        Dim FrequencyStart As Integer
+        Dim FrequencyEnd As Integer
         Dim Newinipath As String = Application.StartupPath + "\Setting.ini"
         Dim sr As IO.StreamReader
         Try
@@ -66,17 +63,18 @@ Module Module1_Setting
             LangFlag = False
         End If
         For I6 = 0 To I5
-            ' Headers must match exactly, case included. If a header is absent, I0 or I3 stays 0.
+            ' Headers must match exactly, case included. If a header is absent, FrequencyStart or
+            ' FrequencyEnd stays 0.
             If SetLang(I6) = "[Frequency]" Then
-                I0 = I6 + 1
+                FrequencyStart = I6 + 1
             End If
             If SetLang(I6) = "[Channel]" Then
-                I3 = I6 - 1
+                FrequencyEnd = I6 - 1
             End If
         Next
 
         ' 得到大项的设置
-        For I5 = 0 To I0
+        For I5 = 0 To FrequencyStart
             Setstr = Mid(Replace(SetLang(I5), " ", ""), 1, 9).ToLower
             If Setstr = "masterkey" Then
                 ' "masterkey=" is 10 characters, so the value starts at 11 and only its first 6
@@ -91,17 +89,14 @@ Module Module1_Setting
             If Setstr = "comport" Then
                 ' "Comport=" is 8 characters after spaces are removed: "Comport = COM3" gives
                 ' "COM3".
-                SaveCompotr = Mid(Replace(SetLang(I5), " ", ""), 9, Len(Replace(SetLang(I5), " ", "")) - 8)
+                SaveComport = Mid(Replace(SetLang(I5), " ", ""), 9, Len(Replace(SetLang(I5), " ", "")) - 8)
             End If
         Next
 
-        Structring0 = New String(100) {}
-        Structring1 = New String(100) {}
-        Structring2 = New String(100) {}
         Dim Index As Integer
         Index = 0
         ' 得到频率参数
-        For I5 = I0 To I3
+        For I5 = FrequencyStart To FrequencyEnd
             Ystr = Replace(SetLang(I5), " ", "")
             EqualPos = InStr(1, Ystr, "=")
 
@@ -131,7 +126,7 @@ EndLine:
         Com1Max = Index / 3
 
         '得到通道数
-        For I5 = I3 To FileLong - 2
+        For I5 = FrequencyEnd To FileLong - 2
             If Mid(Replace(SetLang(I5), " ", ""), 1, 7).ToUpper = "CHANNEL" Then
                 ' "Channel=" is 8 characters, so "Channel = 16" gives 16. The prefix test ignores
                 ' case.
@@ -161,7 +156,7 @@ EndLine:
             SetLang(0) = "Language = English"
         End If
 
-        SetLang(1) = "Comport = " + SaveCompotr
+        SetLang(1) = "Comport = " + SaveComport
         ' FileLong - 2 is the last line that was read, so the trailing Nothing is not written: 20
         ' lines give indices 0 to 19.
         For I4 = 0 To FileLong - 2
@@ -176,8 +171,8 @@ EndLine:
         Dim labelstr(1000) As String
         Dim indexFlag As Integer
         Dim I7 As Integer
-        Dim maxstr As String
-        Dim lenstr As String
+        Dim idstr As String
+        Dim textstr As String
         Dim I0 As Integer
         indexFlag = 0
         If (LangFlag = True) Then
@@ -201,11 +196,11 @@ EndLine:
             indexFlag = InStr(1, labelstr(I0), "=")
 
             If indexFlag <> 0 Then
-                maxstr = Trim(Mid(labelstr(I0), 1, InStr(1, labelstr(I0), "=") - 1))
-                lenstr = Trim(Right(labelstr(I0), Len(labelstr(I0)) - InStr(1, labelstr(I0), "=")))
+                idstr = Trim(Mid(labelstr(I0), 1, InStr(1, labelstr(I0), "=") - 1))
+                textstr = Trim(Right(labelstr(I0), Len(labelstr(I0)) - InStr(1, labelstr(I0), "=")))
                 For I7 = 1000 To 2000
-                    If I7 = Val(maxstr) Then
-                        LangStr(I7) = lenstr
+                    If I7 = Val(idstr) Then
+                        LangStr(I7) = textstr
                         Exit For
                     End If
                 Next
