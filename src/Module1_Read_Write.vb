@@ -16,7 +16,7 @@ Module Module1_Read_Write
     '-------------------------------------------------------------------
     Public Sub ReadToLoad()
         '更新頻道資料
-        Dim STRFQ, STRCTCS, STRDCSN, STRDCSI As String
+        Dim STRFQ, STRCTCS, STRDCSN As String
         Dim SINTFQ As Integer
         Dim SINGFQ As Single
         Dim SINTCOM1 As Integer
@@ -36,7 +36,6 @@ Module Module1_Read_Write
             ' The frequency sits in bytes 4 to 7 with the low byte first, so it is read from byte
             ' 7 down to byte 4. Val then reads the hex digits as decimal digits. Bytes
             ' &H25,&H06,&H60,&H44 give "44600625", which becomes 446.00625.
-            STRDCSI = NUMtoHEX(ReadData(2 * (SINTFQ + 1) + 5, 11)) & NUMtoHEX(ReadData(2 * (SINTFQ + 1) + 5, 10)) & NUMtoHEX(ReadData(2 * (SINTFQ + 1) + 5, 9)) & NUMtoHEX(ReadData(2 * (SINTFQ + 1) + 5, 8))
 
             '如果STRFQ為不存在
             If STRFQ = "FFFFFFFF" Then
