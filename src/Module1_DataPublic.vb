@@ -642,15 +642,15 @@ Module Module1_DataPublic
     ''' run inside this call, so a caller waiting here must tolerate re-entry.
     ''' </summary>
     Public Sub Sleep(ByVal Interval)
-        Dim TmStr As DateTime
-        TmStr = DateTime.Now
+        Dim StartTime As DateTime
+        StartTime = DateTime.Now
         ' Ticks are 100 ns, so 10000 ticks make one millisecond and Interval is in milliseconds.
         ' Sleep(250) waits until 2,500,000 ticks have passed.
-        Dim tmp As Long = Interval * 10000
+        Dim WaitTicks As Long = Interval * 10000
         ' Elapsed time is measured on DateTime.Now, so a change of the system clock during the
         ' wait lengthens or shortens it. A zero or negative Interval fails the first test and
         ' returns without pumping any messages.
-        While DateTime.Now.Ticks - TmStr.Ticks < tmp
+        While DateTime.Now.Ticks - StartTime.Ticks < WaitTicks
             Application.DoEvents()
         End While
     End Sub
@@ -708,11 +708,11 @@ Module Module1_DataPublic
             ' Row 2*(k+1)+6 walks the even rows 8, 10, ... 38, sixteen in all, and only column 8
             ' is touched. The bit of value 8 is cleared first so that A = 0 really turns it off;
             ' the OR alone could only set it.
-            ReadData(2 * (k + 1) + 6, 8) = CByte((ReadData(2 * (k + 1) + 6, 8) And (Not 8)))
+            ReadData(2 * (k + 1) + 6, 8) = CByte(ReadData(2 * (k + 1) + 6, 8) And (Not 8))
             ' A is meant to be 0 or 1, so 8*A ORs in 0 or 8. A = 2 would set the bit of value 16
             ' instead. An A of 32 or more, or below 0, pushes the result out of 0..255, and CByte
             ' then throws an OverflowException.
-            ReadData(2 * (k + 1) + 6, 8) = CByte((ReadData(2 * (k + 1) + 6, 8) Or (8 * A)))
+            ReadData(2 * (k + 1) + 6, 8) = CByte(ReadData(2 * (k + 1) + 6, 8) Or (8 * A))
 
         Next
     End Sub
